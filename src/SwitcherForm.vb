@@ -26,6 +26,9 @@ Public Class SwitcherForm
         Call DoSwitch()
     End Sub
     Private Sub DoSwitch()
+        Me.TargetZipFullFileName = txtFullZipFileName.Text
+        Me.TargetDeployToDirectory = txtTargetDeployToDirectory.Text
+        Me.TargetProgramFullFileName = txtTargetProgramFullFileName.Text
         If (Me.TargetZipFullFileName <> String.Empty) Then
 
             Try
